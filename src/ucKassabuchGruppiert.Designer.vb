@@ -56,6 +56,7 @@ Partial Class ucKassabuchGruppiert
         Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.AutoGenerateColumns = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.JahrDataGridViewTextBoxColumn, Me.FinanzOnlineBereichDataGridViewTextBoxColumn, Me.FinanzOnlineNrDataGridViewTextBoxColumn, Me.GruppeDataGridViewTextBoxColumn, Me.SummeAusgangDataGridViewTextBoxColumn, Me.SummeEingangDataGridViewTextBoxColumn, Me.InBuchhaltungDataGridViewTextBoxColumn, Me.EinkommenRelevantDataGridViewTextBoxColumn, Me.UstRelevantDataGridViewTextBoxColumn})

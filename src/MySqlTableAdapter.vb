@@ -1,0 +1,37 @@
+Imports MySql.Data.MySqlClient
+
+''' <summary>
+''' What the typed DataSets' table adapters share: their own connection, which callers point at
+''' the current database, Fill from their query, and Update through a command builder.
+''' </summary>
+Public MustInherit Class MySqlTableAdapter
+    Inherits System.ComponentModel.Component
+
+    Private ReadOnly SelectSql As String
+    Public Property Connection As New MySqlConnection
+    Public Property ClearBeforeFill As Boolean = True
+
+    Protected Sub New(selectSql As String)
+        Me.SelectSql = selectSql
+    End Sub
+
+    Public Function Fill(table As DataTable) As Integer
+        Return Fill(table, New MySqlParameter() {})
+    End Function
+
+    Protected Function Fill(table As DataTable, parameters As MySqlParameter()) As Integer
+        If ClearBeforeFill Then table.Clear()
+        Using da As New MySqlDataAdapter(SelectSql, Connection)
+            da.SelectCommand.Parameters.AddRange(parameters)
+            Return da.Fill(table)
+        End Using
+    End Function
+
+    ''' <summary>Writes the added, edited and deleted rows among these; rows are matched on the primary key.</summary>
+    Public Function Update(rows As DataRow()) As Integer
+        Using da As New MySqlDataAdapter(SelectSql, Connection), cb As New MySqlCommandBuilder(da)
+            cb.ConflictOption = ConflictOption.OverwriteChanges
+            Return da.Update(rows)
+        End Using
+    End Function
+End Class

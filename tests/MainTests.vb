@@ -1,0 +1,63 @@
+Public Class MainTests
+    Inherits TestDb
+
+    Private Shared Sub Book(datum As Date, gruppe As Integer, eingang As Object, ausgang As Object)
+        Exec("insert into buchkassabuch (Datum, Typ, Konto, BetragEingang, BetragAusgang, Gruppe, Beschreibung) values (@p0, 'Bank', 'AT1', @p1, @p2, @p3, 'Test')",
+             datum, eingang, ausgang, gruppe)
+    End Sub
+
+    Private Shared Function GridRows(form As IntraSell_Buchhaltung.Main) As List(Of String)
+        Return form.UcKassabuchGruppiert1.DataGridView1.Rows.Cast(Of DataGridViewRow).
+            Where(Function(r) Not r.IsNewRow).
+            Select(Function(r) FormattableString.Invariant($"{r.Cells(0).Value} {r.Cells(3).Value} {r.Cells(4).Value:0.00} {r.Cells(5).Value:0.00}")).ToList()
+    End Function
+
+    Public Sub New()
+        Exec("insert into buchgruppen (ID, GruppeName, FinanzOnlineNr) values (1, 'Erlöse', '9040'), (2, 'Büro', '9230')")
+        Book(Today, 1, 500.5D, Nothing)
+        Book(Today, 2, Nothing, 200.25D)
+        Book(Today, 2, Nothing, 100D)
+        Book(Today.AddYears(-1), 1, 300D, Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub J1_ShowsThisYearsGroupsAndTotals()
+        Using form As New IntraSell_Buchhaltung.Main
+            form.Show()
+            Pump()
+            Assert.Equal(Enumerable.Range(0, 11).Select(Function(i) CObj(Today.Year - i)), form.cbJahr.Items.Cast(Of Object))
+            Dim rows = GridRows(form)
+            rows.Sort()
+            Assert.Equal({$"{Today.Year} Büro 300.25 0.00", $"{Today.Year} Erlöse 0.00 500.50"}, rows)
+            Dim uc = form.UcKassabuchGruppiert1
+            Assert.Equal(500.5D, CDec(uc.TextBoxSummeEingang.Text))
+            Assert.Equal(300.25D, CDec(uc.TextBoxSummeAusgang.Text))
+            Assert.Equal(200.25D, CDec(uc.TextBoxSumme.Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J2_LastYearChosenShowsLastYear()
+        Using form As New IntraSell_Buchhaltung.Main
+            form.Show()
+            Pump()
+            form.cbJahr.SelectedIndex = 1
+            Pump()
+            Assert.Equal({$"{Today.Year - 1} Erlöse 0.00 300.00"}, GridRows(form))
+            Dim uc = form.UcKassabuchGruppiert1
+            Assert.Equal(300D, CDec(uc.TextBoxSummeEingang.Text))
+            Assert.Equal(0D, CDec(uc.TextBoxSummeAusgang.Text))
+            Assert.Equal(300D, CDec(uc.TextBoxSumme.Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J11_CloseButtonClosesMain()
+        Dim form As New IntraSell_Buchhaltung.Main
+        form.Show()
+        Pump()
+        form.ButtonSchliessen.PerformClick()
+        Pump()
+        Assert.True(form.IsDisposed)
+    End Sub
+End Class
