@@ -62,6 +62,7 @@ Partial Class ImportBankkontoBewegungen
         Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.AutoGenerateColumns = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewButtonColumnImportiere, Me.IBANDataGridViewTextBoxColumn, Me.BuchungsdatumDataGridViewTextBoxColumn, Me.BuchungstextDataGridViewTextBoxColumn, Me.BetragDataGridViewTextBoxColumn, Me.ImportInBuchhaltungDataGridViewTextBoxColumn, Me.MitMwStDataGridViewTextBoxColumn, Me.ImportInGruppeDataGridViewTextBoxColumn, Me.IDNRDataGridViewTextBoxColumn, Me.RechnungsNummer, Me.MWST, Me.ImportiertDataGridViewTextBoxColumn})

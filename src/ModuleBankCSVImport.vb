@@ -111,15 +111,15 @@ Public Module ModuleBankCSVImport
 
             Dim iBAN As String = col(0)
             Dim auszugsnummer As String = ""
-            Dim buchungsdatum As String = ToMySQLDate(col(2))
-            Dim valutadatum As String = ToMySQLDate(col(3))
-            Dim umsatzZeit As String = ToMySQLDate(col(3))
             Dim zahlungsReferenzRechnungsnummer As Object = Clean(col(5))
             Dim verwendungsZweck As String = col(5)
             Dim betragStr = Replace(Replace(col(4), ".", ""), ",", ".")
             Dim buchungsText As Object = Clean(col(1))
             Dim buchungstext2 As String = ""
             If IsNumeric(betragStr) Then
+                Dim buchungsdatum As String = ToMySQLDate(col(2))
+                Dim valutadatum As String = ToMySQLDate(col(3))
+                Dim umsatzZeit As String = ToMySQLDate(col(3))
 
                 Dim dBuchungsdatum As DateTime = DateTime.Parse(buchungsdatum)
                 If dBuchungsdatum >= abDatum Then
@@ -168,23 +168,23 @@ Public Module ModuleBankCSVImport
 
             Dim iBAN As Object = col(4)
             Dim auszugsnummer As String = ""
-            Dim buchungsdatum As String = ToMySQLDateVisa(col(0))
-
-            Dim valutadatum As String = ""
-            ' An unparseable value date falls back to the booking date instead of dropping the
-            ' line.
-            Try
-                valutadatum = ToMySQLDateVisa(col(2))
-            Catch
-                valutadatum = buchungsdatum
-            End Try
-            Dim umsatzZeit As String = ToMySQLDateVisa(col(1))
             Dim zahlungsReferenzRechnungsnummer As String = ""
             Dim waehrung As Object = col(5)
             Dim betragStr = Replace(Replace(col(6), ".", ""), ",", ".")
             Dim buchungsText As Object = Clean(col(3))
             Dim buchungstext2 As String = ""
             If IsNumeric(betragStr) Then
+                Dim buchungsdatum As String = ToMySQLDateVisa(col(0))
+
+                Dim valutadatum As String = ""
+                ' An unparseable value date falls back to the booking date instead of dropping the
+                ' line.
+                Try
+                    valutadatum = ToMySQLDateVisa(col(2))
+                Catch
+                    valutadatum = buchungsdatum
+                End Try
+                Dim umsatzZeit As String = ToMySQLDateVisa(col(1))
 
                 Dim dBuchungsdatum As DateTime = DateTime.Parse(buchungsdatum)
                 If dBuchungsdatum >= abDatum Then

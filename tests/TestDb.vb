@@ -22,6 +22,22 @@ Public Class TestDb
         End Using
     End Function
 
+    ''' <summary>Closes each modal window (message box, dialog) that opens while the action runs; returns their titles.</summary>
+    Public Shared Function CloseDialogs(action As Action) As List(Of String)
+        Dim titles As New List(Of String)
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                           titles.Add(f.Text)
+                                           f.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Return titles
+    End Function
+
     ''' <summary>Lets the forms handle their pending events.</summary>
     Public Shared Sub Pump()
         For i = 1 To 20
