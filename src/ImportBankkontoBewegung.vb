@@ -76,7 +76,7 @@ Public Class ImportBankkontoBewegung
             ' afterwards wins.
             If (ComboBoxRechnung.SelectedValue > 0) Then
                 Dim select1 As String = String.Format("select KundNr from buchVorgang where Typ='AR' and Nummer={0}", CLng(ComboBoxRechnung.SelectedValue))
-                Dim kunde As String = IntraSell_DLL.FunctionsVars.FirstRow(select1)
+                Dim kunde As Object = IntraSell_DLL.FunctionsVars.FirstRow(select1)
                 Me.ComboBoxKunde.SelectedValue = kunde
                 ' The group is looked up by FinanzOnlineNr 9040; if the lookup fails, the handler
                 ' below ignores the error, and fields set before it keep their new values.

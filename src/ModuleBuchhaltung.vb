@@ -132,7 +132,8 @@ Module ModuleBuchhaltung
             t.Commit()
         Catch ex As Exception
             ' Errors are only reported, not rethrown, so the caller cannot tell whether the row
-            ' was posted.
+            ' was posted. Closing the connection rolls back what the open transaction wrote.
+            CurrentDB.Close()
             HandleAppError(ex, Nothing, False)
         End Try
 

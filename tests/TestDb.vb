@@ -22,13 +22,23 @@ Public Class TestDb
         End Using
     End Function
 
-    ''' <summary>Closes each modal window (message box, dialog) that opens while the action runs; returns their titles.</summary>
-    Public Shared Function CloseDialogs(action As Action) As List(Of String)
+    ''' <summary>The rows of the query, read on a connection of the test's own.</summary>
+    Public Shared Function Query(sql As String) As DataTable
+        Dim table As New DataTable
+        Using da As New MySqlDataAdapter(sql, IntraSell_DLL.FunctionsDB.CurrentDB.ConnectionString)
+            da.Fill(table)
+        End Using
+        Return table
+    End Function
+
+    ''' <summary>Closes each modal window (message box, dialog) that opens while the action runs; hands each to onDialog first; returns their titles.</summary>
+    Public Shared Function CloseDialogs(action As Action, Optional onDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim titles As New List(Of String)
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick, Sub()
                                        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
                                            titles.Add(f.Text)
+                                           onDialog?.Invoke(f)
                                            f.Close()
                                        Next
                                    End Sub
