@@ -53,6 +53,7 @@ Partial Class Konten
         Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.AutoGenerateColumns = False
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IDDataGridViewTextBoxColumn, Me.GruppeNameDataGridViewTextBoxColumn, Me.FinanzOnlineBereichDataGridViewTextBoxColumn, Me.FinanzOnlineNrDataGridViewTextBoxColumn, Me.FinanzOnlineNrUstDataGridViewTextBoxColumn, Me.FinanzOnlineNotizDataGridViewTextBoxColumn, Me.UstRelevantDataGridViewTextBoxColumn, Me.EinkommenRelevantDataGridViewTextBoxColumn, Me.PrivatanteilDataGridViewTextBoxColumn})
