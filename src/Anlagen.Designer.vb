@@ -77,8 +77,8 @@ Partial Class Anlagen
         '
         'BuchanlagenBindingSource
         '
-        Me.BuchanlagenBindingSource.DataMember = "buchanlagen"
         Me.BuchanlagenBindingSource.DataSource = Me.DsAnlagenBindingSource
+        Me.BuchanlagenBindingSource.DataMember = "buchanlagen"
         '
         'DsAnlagenBindingSource
         '
@@ -135,8 +135,8 @@ Partial Class Anlagen
         '
         'FKbuchanlagenbuchanlagenabschreibungBindingSource
         '
-        Me.FKbuchanlagenbuchanlagenabschreibungBindingSource.DataMember = "FK_buchanlagen_buchanlagen_abschreibung"
         Me.FKbuchanlagenbuchanlagenabschreibungBindingSource.DataSource = Me.BuchanlagenBindingSource
+        Me.FKbuchanlagenbuchanlagenabschreibungBindingSource.DataMember = "FK_buchanlagen_buchanlagen_abschreibung"
         '
         'BuchanlagenabschreibungBindingSource
         '

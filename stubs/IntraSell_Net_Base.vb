@@ -22,11 +22,21 @@ Namespace IntraSell_Net_Base
             Controls.Add(ParentBindingNavigator)
         End Sub
 
-        ''' <summary>Keeps the close button inside the window, at the bottom right, whatever place the designer gave it.</summary>
+        ''' <summary>
+        ''' Keeps the close button inside the window, at the bottom right, whatever place the designer
+        ''' gave it. The form's grids are unbound while its Load handlers fill their data and bound
+        ''' again afterwards: Mono's DataGridView loses rows that arrive one by one in a bound, empty grid.
+        ''' </summary>
         Protected Overrides Sub OnLoad(e As EventArgs)
             ButtonSchliessen.Location = New Point(Math.Min(ButtonSchliessen.Left, ClientSize.Width - ButtonSchliessen.Width - 8),
                                                   Math.Min(ButtonSchliessen.Top, ClientSize.Height - ButtonSchliessen.Height - 8))
+            Dim grids = Controls.OfType(Of DataGridView)().Where(Function(g) g.DataSource IsNot Nothing).ToList()
+            Dim sources = grids.Select(Function(g) g.DataSource).ToList()
+            grids.ForEach(Sub(g) g.DataSource = Nothing)
             MyBase.OnLoad(e)
+            For i = 0 To grids.Count - 1
+                grids(i).DataSource = sources(i)
+            Next
         End Sub
 
         Private Sub SaveItem_Click(sender As Object, e As EventArgs) Handles SaveItem.Click

@@ -1,0 +1,48 @@
+Imports IntraSell_Buchhaltung
+
+Public Class AnlagenTests
+    Inherits TestDb
+
+    Public Sub New()
+        Exec("insert into buchanlagen (AnlagenNr, Bezeichnung, GekauftAm, Preis, Wert, Abschreibung, Abschreibungsmethode) values
+              ('A1', 'Laptop', '2024-03-01', 1500, 1000, 500, 'linear'), ('A2', 'Auto', '2023-01-15', 30000, 18000, 6000, 'linear')")
+        Exec("insert into buchanlagen_abschreibung (AnlagenNr, Jahr, Summe) values ('A1', 2024, 500), ('A2', 2023, 6000), ('A2', 2024, 6000)")
+    End Sub
+
+    Private Shared Function Lower(form As Anlagen) As String()
+        Return form.DataGridView2.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
+            Select(Function(r) FormattableString.Invariant($"{r.Cells(1).Value} {r.Cells(2).Value} {r.Cells(3).Value:0.00}")).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub J3_LowerGridFollowsTheSelectedAsset()
+        Using form As New Anlagen
+            form.Show()
+            Pump()
+            Assert.Equal({"A1", "A2"}, form.dgvAnlagen.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+            Assert.Equal({"A1 2024 500.00"}, Lower(form))
+            form.dgvAnlagen.CurrentCell = form.dgvAnlagen.Rows(1).Cells(0)
+            Pump()
+            Assert.Equal({"A2 2023 6000.00", "A2 2024 6000.00"}, Lower(form))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J3_SaveWritesNewEditedAndDeletedRows()
+        Using form As New Anlagen
+            form.Show()
+            Pump()
+            Dim ds = form.DsAnlagen
+            ds.buchanlagen.Rows.Add("A3", "Drucker", New Date(2025, 5, 1), DBNull.Value, 400D, 300D, 100D, False, "linear")
+            ds.buchanlagen_abschreibung.Rows.Add(Nothing, "A3", 2025, 100D)
+            ds.buchanlagen_abschreibung.Rows.Add(Nothing, "A3", 2026, 100D)
+            ds.buchanlagen_abschreibung.Select("AnlagenNr = 'A1'")(0)("Summe") = 450D
+            ds.buchanlagen.Rows.Find("A2").Delete()
+            Assert.Empty(CloseDialogs(Sub() form.ParentBindingNavigator.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Speichern").PerformClick()))
+        End Using
+        Assert.Equal({"A1", "A3"}, Query("select AnlagenNr from buchanlagen order by AnlagenNr").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+        Assert.Equal({"A1 2024 450.00", "A3 2025 100.00", "A3 2026 100.00"},
+                     Query("select AnlagenNr, Jahr, Summe from buchanlagen_abschreibung order by AnlagenNr, Jahr").Rows.Cast(Of DataRow).
+                        Select(Function(r) FormattableString.Invariant($"{r(0)} {r(1)} {r(2):0.00}")))
+    End Sub
+End Class
