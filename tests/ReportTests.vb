@@ -43,4 +43,18 @@ Public Class ReportTests
         Assert.Equal({"A1 Laptop 03/01/2024 00:00:00 1500.00 linear 2024 500.00", "A2 Auto 01/15/2023 00:00:00 30000.00 linear 2023 6000.00",
                       "A2 Auto 01/15/2023 00:00:00 30000.00 linear 2024 6000.00"}, rows)
     End Sub
+
+    <Fact>
+    Public Sub J9_MissingReportShowsItsErrorInTheControl()
+        Using main As New Main, window As New IntraSell_Net_Reports.ReportViewer
+            main.InitConn()
+            window.Show()
+            Dim viewer = window.GetReportViewer()
+            main.ShowReport_MWST(viewer, "Fehlt.rdlc")
+            Dim shown = viewer.Controls.OfType(Of Label).Single()
+            Assert.True(shown.Visible)
+            Assert.Contains("IntraSell_Buchhaltung.Fehlt.rdlc", shown.Text)
+            Assert.False(viewer.Controls.OfType(Of DataGridView).Single().Visible)
+        End Using
+    End Sub
 End Class
