@@ -1,5 +1,3 @@
-Imports MySql.Data.MySqlClient
-
 ''' <summary>
 ''' What the typed DataSets' table adapters share: their own connection, which callers point at
 ''' the current database, Fill from their query, and Update through a command builder.

@@ -1,7 +1,5 @@
 ' Stand-in for IntraSell_Net_Base, the maker's form library, which cannot be had here.
 ' Only the members that the program calls, written from their callers.
-Imports IntraSell_DLL
-
 Namespace IntraSell_Net_Base
     ''' <summary>Base of the program's forms: a navigator with a Save button at the top and a close button.</summary>
     Public Class AbstractForm

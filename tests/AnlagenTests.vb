@@ -1,5 +1,3 @@
-Imports IntraSell_Buchhaltung
-
 Public Class AnlagenTests
     Inherits TestDb
 
