@@ -9,6 +9,15 @@ Public MustInherit Class MySqlTableAdapter
     Public Property Connection As New MySqlConnection
     Public Property ClearBeforeFill As Boolean = True
 
+    ''' <summary>Adds the table's auto-increment key: new rows count down from -1 until Update reads the id that the database gave them.</summary>
+    Friend Shared Sub AddAutoIncrementKey(table As DataTable, name As String)
+        Dim key As DataColumn = table.Columns.Add(name, GetType(Integer))
+        key.AutoIncrement = True
+        key.AutoIncrementSeed = -1
+        key.AutoIncrementStep = -1
+        table.PrimaryKey = {key}
+    End Sub
+
     Protected Sub New(selectSql As String)
         Me.SelectSql = selectSql
     End Sub

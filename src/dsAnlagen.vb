@@ -16,11 +16,7 @@ Partial Public Class dsAnlagen
         anlagen.Columns.Add("Abschreibungsmethode", GetType(String))
 
         Dim abschreibung As DataTable = Tables.Add("buchanlagen_abschreibung")
-        Dim id As DataColumn = abschreibung.Columns.Add("ID", GetType(Integer))
-        id.AutoIncrement = True
-        id.AutoIncrementSeed = -1
-        id.AutoIncrementStep = -1
-        abschreibung.PrimaryKey = {id}
+        MySqlTableAdapter.AddAutoIncrementKey(abschreibung, "ID")
         abschreibung.Columns.Add("AnlagenNr", GetType(String))
         abschreibung.Columns.Add("Jahr", GetType(Integer))
         abschreibung.Columns.Add("Summe", GetType(Decimal))

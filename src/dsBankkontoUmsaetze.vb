@@ -187,7 +187,7 @@ Namespace dsBankkontoUmsaetzeTableAdapters
 
         ''' <summary>Loads the movements booked on or after DatumAb.</summary>
         Public Overloads Function Fill(table As DataTable, DatumAb As Date) As Integer
-            Return Fill(table, {New MySql.Data.MySqlClient.MySqlParameter("DatumAb", DatumAb.Date)})
+            Return Fill(table, {New MySqlParameter("DatumAb", DatumAb.Date)})
         End Function
     End Class
 End Namespace

@@ -5,11 +5,7 @@ Partial Public Class dsBuchGruppen
     Public Sub New()
         DataSetName = "dsBuchGruppen"
         Dim t As DataTable = Tables.Add("buchgruppen")
-        Dim id As DataColumn = t.Columns.Add("ID", GetType(Integer))
-        id.AutoIncrement = True
-        id.AutoIncrementSeed = -1
-        id.AutoIncrementStep = -1
-        t.PrimaryKey = {id}
+        MySqlTableAdapter.AddAutoIncrementKey(t, "ID")
         t.Columns.Add("GruppeName", GetType(String))
         t.Columns.Add("FinanzOnlineBereich", GetType(String))
         t.Columns.Add("FinanzOnlineNr", GetType(String))
