@@ -12,6 +12,13 @@ Public Class MainTests
             Select(Function(r) FormattableString.Invariant($"{r.Cells(0).Value} {r.Cells(3).Value} {r.Cells(4).Value:0.00} {r.Cells(5).Value:0.00}")).ToList()
     End Function
 
+    Private Shared Sub AssertTotals(form As IntraSell_Buchhaltung.Main, eingang As Decimal, ausgang As Decimal, summe As Decimal)
+        Dim uc = form.UcKassabuchGruppiert1
+        Assert.Equal(eingang, CDec(uc.TextBoxSummeEingang.Text))
+        Assert.Equal(ausgang, CDec(uc.TextBoxSummeAusgang.Text))
+        Assert.Equal(summe, CDec(uc.TextBoxSumme.Text))
+    End Sub
+
     Public Sub New()
         Exec("insert into buchgruppen (ID, GruppeName, FinanzOnlineNr) values (1, 'Erlöse', '9040'), (2, 'Büro', '9230')")
         Book(Today, 1, 500.5D, Nothing)
@@ -29,10 +36,7 @@ Public Class MainTests
             Dim rows = GridRows(form)
             rows.Sort()
             Assert.Equal({$"{Today.Year} Büro 300.25 0.00", $"{Today.Year} Erlöse 0.00 500.50"}, rows)
-            Dim uc = form.UcKassabuchGruppiert1
-            Assert.Equal(500.5D, CDec(uc.TextBoxSummeEingang.Text))
-            Assert.Equal(300.25D, CDec(uc.TextBoxSummeAusgang.Text))
-            Assert.Equal(200.25D, CDec(uc.TextBoxSumme.Text))
+            AssertTotals(form, 500.5D, 300.25D, 200.25D)
         End Using
     End Sub
 
@@ -44,10 +48,7 @@ Public Class MainTests
             form.cbJahr.SelectedIndex = 1
             Pump()
             Assert.Equal({$"{Today.Year - 1} Erlöse 0.00 300.00"}, GridRows(form))
-            Dim uc = form.UcKassabuchGruppiert1
-            Assert.Equal(300D, CDec(uc.TextBoxSummeEingang.Text))
-            Assert.Equal(0D, CDec(uc.TextBoxSummeAusgang.Text))
-            Assert.Equal(300D, CDec(uc.TextBoxSumme.Text))
+            AssertTotals(form, 300D, 0D, 300D)
         End Using
     End Sub
 
