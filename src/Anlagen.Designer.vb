@@ -65,6 +65,7 @@ Partial Class Anlagen
         '
         Me.dgvAnlagen.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.dgvAnlagen.AllowUserToAddRows = False
         Me.dgvAnlagen.AutoGenerateColumns = False
         Me.dgvAnlagen.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvAnlagen.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.AnlagenNrDataGridViewTextBoxColumn, Me.BezeichnungDataGridViewTextBoxColumn, Me.GekauftAmDataGridViewTextBoxColumn, Me.VerkauftAmDataGridViewTextBoxColumn, Me.PreisDataGridViewTextBoxColumn, Me.WertDataGridViewTextBoxColumn, Me.AbschreibungDataGridViewTextBoxColumn, Me.InBuchhaltungDataGridViewTextBoxColumn, Me.AbschreibungsmethodeDataGridViewTextBoxColumn})
@@ -99,6 +100,7 @@ Partial Class Anlagen
         Me.DataGridView2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView2.AllowUserToAddRows = False
         Me.DataGridView2.AutoGenerateColumns = False
         Me.DataGridView2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IDDataGridViewTextBoxColumn, Me.AnlagenNrDataGridViewTextBoxColumn1, Me.JahrDataGridViewTextBoxColumn, Me.SummeDataGridViewTextBoxColumn})

@@ -11,12 +11,14 @@ Public Class Anlagen
             Me.Buchanlagen_abschreibungTableAdapter.Fill(DsAnlagen.buchanlagen_abschreibung)
             Me.ds = DsAnlagen
             ParentBindingNavigator.BindingSource = DsAnlagenBindingSource
+            AddHandler ParentBindingNavigator.AddNewItem.Click, AddressOf AddNewItem_Click
         Catch ex As Exception
             HandleAppError(ex, Nothing, False)
         End Try
     End Sub
     Friend Sub GrartikelBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles MyBase.Save
         Try
+            EndEdits()
             Me.DsAnlagenBindingSource.EndEdit()
             ' UpdateAll saves both tables in one pass: inserts first, then updates, then deletes.
             Me.TableAdapterManager.UpdateAll(Me.DsAnlagen)
@@ -28,5 +30,73 @@ Public Class Anlagen
     End Sub
     Private Sub Form_Verlassen() Handles MyBase.Verlassen
         Me.Close()
+    End Sub
+
+    ' The grids have no empty line for a new row (Mono's grid cannot add through it): the navigator's
+    ' "+" and "x" work on the grid that has the focus. What was typed in the grid left is committed
+    ' first, so that a new asset has its number before its depreciation rows are added. Mono loses the
+    ' keyboard focus when the grid left was editing a cell: it is given to the grid entered.
+    Private Sub Grid_Enter(sender As Object, e As EventArgs) Handles dgvAnlagen.Enter, DataGridView2.Enter
+        If ParentBindingNavigator.BindingSource IsNot sender.DataSource Then
+            TryEndEdits()
+            ParentBindingNavigator.BindingSource = sender.DataSource
+        End If
+        sender.Focus()
+    End Sub
+
+    ' Before another asset is chosen with the mouse, the one left is committed.
+    Private Sub dgvAnlagen_MouseDown(sender As Object, e As MouseEventArgs) Handles dgvAnlagen.MouseDown
+        Dim row As Integer = dgvAnlagen.HitTest(e.X, e.Y).RowIndex
+        If row >= 0 AndAlso row <> BuchanlagenBindingSource.Position Then TryEndEdits()
+    End Sub
+
+    ' Before the navigator's buttons act, what is being typed is committed (after a deletion Mono's grid
+    ' would write it into the next row); the rows are committed too, but not one that is to be deleted.
+    Private Sub Navigator_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles ParentBindingNavigator.ItemClicked
+        If e.ClickedItem Is ParentBindingNavigator.DeleteItem Then
+            dgvAnlagen.EndEdit()
+            DataGridView2.EndEdit()
+        Else
+            TryEndEdits()
+        End If
+    End Sub
+
+    ''' <summary>Commits the cell being edited and its row in both grids.</summary>
+    Private Sub EndEdits()
+        dgvAnlagen.EndEdit()
+        DataGridView2.EndEdit()
+        BuchanlagenBindingSource.EndEdit()
+        FKbuchanlagenbuchanlagenabschreibungBindingSource.EndEdit()
+    End Sub
+
+    ''' <summary>EndEdits; an asset that cannot be committed (no number, or one taken) is reported and dropped, rather than ending the program.</summary>
+    Private Sub TryEndEdits()
+        Try
+            EndEdits()
+        Catch ex As Exception
+            BuchanlagenBindingSource.CancelEdit()
+            HandleAppError(ex, Nothing, False)
+        End Try
+    End Sub
+
+    ' The navigator's "+" puts the cursor on the first cell of the new row (Mono's BindingSource.AddNew
+    ' leaves it where it was).
+    Private Sub AddNewItem_Click(sender As Object, e As EventArgs)
+        Dim grid = If(ParentBindingNavigator.BindingSource Is BuchanlagenBindingSource, dgvAnlagen, DataGridView2)
+        grid.CurrentCell = grid.Rows(ParentBindingNavigator.BindingSource.Count - 1).Cells(0)
+    End Sub
+
+    ' Mono's grid shows a committed new row twice (the DataView reports it as added once more), and after
+    ' a deletion it goes one row too far: the grid is set right once the event is over.
+    Private Sub Source_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles BuchanlagenBindingSource.ListChanged, FKbuchanlagenbuchanlagenabschreibungBindingSource.ListChanged
+        Dim grid = If(sender Is BuchanlagenBindingSource, dgvAnlagen, DataGridView2)
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso grid.Rows.Count > sender.Count Then BeginInvoke(Sub() sender.ResetBindings(False))
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemDeleted Then BeginInvoke(Sub() sender.Position = e.NewIndex)
+    End Sub
+
+    ' Runs before the lower grid is reset to the new asset's rows: Mono's grid would move to the old
+    ' row number, which the new asset may not have.
+    Private Sub BuchanlagenBindingSource_CurrentChanged(sender As Object, e As EventArgs) Handles BuchanlagenBindingSource.CurrentChanged
+        FKbuchanlagenbuchanlagenabschreibungBindingSource.Position = 0
     End Sub
 End Class

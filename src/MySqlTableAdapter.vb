@@ -34,10 +34,14 @@ Public MustInherit Class MySqlTableAdapter
         End Using
     End Function
 
-    ''' <summary>Writes the added, edited and deleted rows among these; rows are matched on the primary key.</summary>
+    ''' <summary>Writes the added, edited and deleted rows among these; rows are matched on the primary key, and an added row takes the id that the database gave it.</summary>
     Public Function Update(rows As DataRow()) As Integer
         Using da As New MySqlDataAdapter(SelectSql, Connection), cb As New MySqlCommandBuilder(da)
             cb.ConflictOption = ConflictOption.OverwriteChanges
+            AddHandler da.RowUpdated, Sub(sender, e)
+                                          Dim key = e.Row.Table.PrimaryKey(0)
+                                          If e.StatementType = StatementType.Insert AndAlso e.Status = UpdateStatus.Continue AndAlso key.AutoIncrement Then e.Row(key) = e.Command.LastInsertedId
+                                      End Sub
             Return da.Update(rows)
         End Using
     End Function

@@ -12,7 +12,7 @@ Partial Public Class dsAnlagen
         anlagen.Columns.Add("Preis", GetType(Decimal))
         anlagen.Columns.Add("Wert", GetType(Decimal))
         anlagen.Columns.Add("Abschreibung", GetType(Decimal))
-        anlagen.Columns.Add("InBuchhaltung", GetType(Boolean))
+        anlagen.Columns.Add("InBuchhaltung", GetType(Boolean)).DefaultValue = False
         anlagen.Columns.Add("Abschreibungsmethode", GetType(String))
 
         Dim abschreibung As DataTable = Tables.Add("buchanlagen_abschreibung")
