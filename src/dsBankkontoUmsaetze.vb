@@ -23,8 +23,10 @@ Partial Public Class dsBankkontoUmsaetze
             Columns.Add("Buchungsdatum", GetType(Date))
             Columns.Add("Buchungstext", GetType(String))
             Columns.Add("Betrag", GetType(Decimal))
-            Columns.Add("ImportInBuchhaltung", GetType(UInt64))
-            Columns.Add("Importiert", GetType(UInt64))
+            ' BIT(1) flags, set through the rows' UInt64 properties; held as Boolean, the only value
+            ' that Mono's grid shows as a checked box.
+            Columns.Add("ImportInBuchhaltung", GetType(Boolean))
+            Columns.Add("Importiert", GetType(Boolean))
             Columns.Add("MitMwSt", GetType(Boolean))
             Columns.Add("ImportInGruppe", GetType(Integer))
             Columns.Add("IDNR", GetType(Integer))

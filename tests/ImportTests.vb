@@ -95,4 +95,16 @@ Public Class ImportTests
             Assert.Equal({"Miete Dezember -500,00"}, shown())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub J5_CheckBoxesShowTheFlags()
+        Exec("insert into `umsaetze-girokonto` (IBAN, Buchungsdatum, Betrag, Buchungstext, ImportInBuchhaltung, Importiert) values
+              ('AT1', @p0, 10, 'Gebucht', 1, 1), ('AT1', @p0, 20, 'Offen', 0, 0)", Today.AddDays(-1))
+        Using form As New IntraSell_Buchhaltung.ImportBankkontoBewegungen
+            form.Show()
+            Pump()
+            Assert.Equal({"Gebucht True True", "Offen False False"}, form.DataGridView1.Rows.Cast(Of DataGridViewRow).
+                Select(Function(r) $"{r.Cells(3).Value} {r.Cells(5).FormattedValue} {r.Cells(11).FormattedValue}").OrderBy(Function(x) x))
+        End Using
+    End Sub
 End Class
