@@ -18,7 +18,7 @@ Public Class Anlagen
     End Sub
     Friend Sub GrartikelBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles MyBase.Save
         Try
-            EndEdits()
+            EndGridEdits(dgvAnlagen, DataGridView2)
             Me.DsAnlagenBindingSource.EndEdit()
             ' UpdateAll saves both tables in one pass: inserts first, then updates, then deletes.
             Me.TableAdapterManager.UpdateAll(Me.DsAnlagen)
@@ -61,37 +61,22 @@ Public Class Anlagen
         End If
     End Sub
 
-    ''' <summary>Commits the cell being edited and its row in both grids.</summary>
-    Private Sub EndEdits()
-        dgvAnlagen.EndEdit()
-        DataGridView2.EndEdit()
-        BuchanlagenBindingSource.EndEdit()
-        FKbuchanlagenbuchanlagenabschreibungBindingSource.EndEdit()
-    End Sub
-
-    ''' <summary>EndEdits; an asset that cannot be committed (no number, or one taken) is reported and dropped, rather than ending the program.</summary>
+    ''' <summary>EndGridEdits of both grids; an asset that cannot be committed (no number, or one taken) is reported and dropped, rather than ending the program.</summary>
     Private Sub TryEndEdits()
         Try
-            EndEdits()
+            EndGridEdits(dgvAnlagen, DataGridView2)
         Catch ex As Exception
             BuchanlagenBindingSource.CancelEdit()
             HandleAppError(ex, Nothing, False)
         End Try
     End Sub
 
-    ' The navigator's "+" puts the cursor on the first cell of the new row (Mono's BindingSource.AddNew
-    ' leaves it where it was).
     Private Sub AddNewItem_Click(sender As Object, e As EventArgs)
-        Dim grid = If(ParentBindingNavigator.BindingSource Is BuchanlagenBindingSource, dgvAnlagen, DataGridView2)
-        grid.CurrentCell = grid.Rows(ParentBindingNavigator.BindingSource.Count - 1).Cells(0)
+        GoToNewRow(If(ParentBindingNavigator.BindingSource Is BuchanlagenBindingSource, dgvAnlagen, DataGridView2))
     End Sub
 
-    ' Mono's grid shows a committed new row twice (the DataView reports it as added once more), and after
-    ' a deletion it goes one row too far: the grid is set right once the event is over.
     Private Sub Source_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles BuchanlagenBindingSource.ListChanged, FKbuchanlagenbuchanlagenabschreibungBindingSource.ListChanged
-        Dim grid = If(sender Is BuchanlagenBindingSource, dgvAnlagen, DataGridView2)
-        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso grid.Rows.Count > sender.Count Then BeginInvoke(Sub() sender.ResetBindings(False))
-        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemDeleted Then BeginInvoke(Sub() sender.Position = e.NewIndex)
+        SetGridRight(If(sender Is BuchanlagenBindingSource, dgvAnlagen, DataGridView2), e)
     End Sub
 
     ' Runs before the lower grid is reset to the new asset's rows: Mono's grid would move to the old

@@ -9,6 +9,7 @@ Public Class Konten
             BuchgruppenTableAdapter.Connection.ConnectionString = CurrentDB.ConnectionString
 
             ds = DsBuchGruppen
+            AddHandler ParentBindingNavigator.AddNewItem.Click, Sub() GoToNewRow(DataGridView1)
 
             LadeDaten()
 
@@ -28,13 +29,24 @@ Public Class Konten
 
     Friend Sub GrartikelBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Save
         Try
-            ' Commits the cell still being edited into its DataSet row; without this, Update would
-            ' miss the last change.
+            ' Commits the cell still being edited into its DataSet row (Mono's Validate does not); without
+            ' this, Update would miss the last change.
+            DataGridView1.EndEdit()
             Me.BuchgruppenBindingSource.EndEdit()
             Me.BuchgruppenTableAdapter.Update(Me.DsBuchGruppen)
         Catch ex As Exception
             HandleAppError(ex)
         End Try
+    End Sub
+
+    ' Before the navigator acts, the cell being typed is committed, and its row unless it is to be deleted
+    ' (Mono's grid would write the cell into the row after it).
+    Private Sub Navigator_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles ParentBindingNavigator.ItemClicked
+        If e.ClickedItem Is ParentBindingNavigator.DeleteItem Then DataGridView1.EndEdit() Else EndGridEdits(DataGridView1)
+    End Sub
+
+    Private Sub BuchgruppenBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles BuchgruppenBindingSource.ListChanged
+        SetGridRight(DataGridView1, e)
     End Sub
 
     Private Sub Form_Verlassen() Handles Me.Verlassen

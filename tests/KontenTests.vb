@@ -43,4 +43,23 @@ Public Class KontenTests
         End Using
         Assert.Equal({"Umbenannt", "Bleibt", "Neu"}, Query("select GruppeName from buchgruppen order by ID").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
     End Sub
+
+    <Fact>
+    Public Sub J4_GroupAddedWithTheNavigatorIsSavedWithTheValueBeingTyped()
+        Exec("insert into buchgruppen (ID, GruppeName) values (1, 'Alt')")
+        Using form As New Konten
+            form.Show()
+            Pump()
+            Dim grid = form.DataGridView1
+            form.ParentBindingNavigator.AddNewItem.PerformClick()
+            grid.CurrentRow.Cells(1).Value = "Versicherung"
+            grid.CurrentCell = grid.CurrentRow.Cells(2)
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "Aufwand"
+            Assert.Empty(CloseDialogs(Sub() form.ParentBindingNavigator.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Speichern").PerformClick()))
+            Pump()
+            Assert.Equal({"Alt", "Versicherung"}, GridNames(form))
+        End Using
+        Assert.Equal({"Alt ", "Versicherung Aufwand"}, Query("select GruppeName, FinanzOnlineBereich from buchgruppen order by ID").Rows.Cast(Of DataRow).Select(Function(r) $"{r(0)} {r(1)}"))
+    End Sub
 End Class
