@@ -23,9 +23,15 @@ Module ModuleGrids
     ''' <summary>
     ''' Mono's grid shows a committed new row twice (the DataView reports it as added once more), and after
     ''' a deletion it goes one row too far: the grid is set right once the BindingSource's event is over.
+    ''' It maps its columns to the list's fields only when it is bound: a grid bound while its list had
+    ''' none (Anlagen's lower grid while no asset is current) is bound again once the list has them.
     ''' </summary>
     Public Sub SetGridRight(grid As DataGridView, e As ListChangedEventArgs)
         Dim source As BindingSource = grid.DataSource
+        If e.ListChangedType = ListChangedType.PropertyDescriptorChanged AndAlso Not grid.Columns(0).IsDataBound Then
+            grid.DataSource = Nothing
+            grid.DataSource = source
+        End If
         If e.ListChangedType = ListChangedType.ItemAdded AndAlso grid.Rows.Count > source.Count Then grid.BeginInvoke(Sub() source.ResetBindings(False))
         If e.ListChangedType = ListChangedType.ItemDeleted Then grid.BeginInvoke(Sub() source.Position = e.NewIndex)
     End Sub

@@ -53,6 +53,9 @@ Public Class AnlagenTests
 
     <Fact>
     Public Sub J3_AssetAndDepreciationAddedWithTheNavigatorAreSaved()
+        ' The first asset: the window opens with no asset current.
+        Exec("delete from buchanlagen_abschreibung")
+        Exec("delete from buchanlagen")
         Using form As New Anlagen
             form.Show()
             Pump()
@@ -69,7 +72,7 @@ Public Class AnlagenTests
             form.DataGridView2.EditingControl.Text = "100"
             Assert.Empty(CloseDialogs(Sub() save.PerformClick()))
             Pump()
-            Assert.Equal({"A1", "A2", "A3", "A4"}, form.dgvAnlagen.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+            Assert.Equal({"A4"}, form.dgvAnlagen.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
             ' A second save finds the new row again under the id that the database gave it.
             form.DataGridView2.CurrentRow.Cells(3).Value = 120D
             Assert.Empty(CloseDialogs(Sub() save.PerformClick()))
