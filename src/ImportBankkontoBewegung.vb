@@ -167,10 +167,8 @@ Public Class ImportBankkontoBewegung
     Private Sub ButtonSelectFile_Click(sender As Object, e As EventArgs) Handles ButtonSelectFile.Click
         Try
             Dim dlgOpen As New OpenFileDialog()
-            ' The dialog result is not checked; after cancelling, FileName is empty and clears the
-            ' field.
-            dlgOpen.ShowDialog()
-            TextBoxFile.Text = dlgOpen.FileName
+            ' Only a chosen file is taken; cancelling keeps the file chosen before.
+            If dlgOpen.ShowDialog() = DialogResult.OK Then TextBoxFile.Text = dlgOpen.FileName
         Catch ex As Exception
             HandleAppError(ex)
         End Try

@@ -86,10 +86,9 @@ Public Class Main
             Dim ds_2 As New dsKassa
             Dim ta_2 As New dsKassaTableAdapters.buch_mwst_monatsweiseTableAdapter
             ta_2.Connection.ConnectionString = FunctionsDB.CurrentDB.ConnectionString
+            ds_2.EnforceConstraints = False
             ta_2.Fill(ds_2.buch_mwst_monatsweise)
 
-
-            ds_2.EnforceConstraints = False
 
             ' The resource name is the root namespace plus the file name, so renaming the .rdlc
             ' file needs the same change here.

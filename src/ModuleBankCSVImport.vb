@@ -32,6 +32,7 @@ Public Module ModuleBankCSVImport
                                 form.LabelStatus.Refresh()
                             End Sub)
             Loop
+            sr.Close()
         Else
             MessageBox.Show($"File {dateiname} does not exist")
         End If

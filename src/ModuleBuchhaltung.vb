@@ -101,8 +101,8 @@ Module ModuleBuchhaltung
                     Throw New Exception("Mwst Gruppe konnte nicht ermittelt werden!")
                 End If
 
-                ' The highest KBID at this point is taken as the net entry inserted just above.
-                Dim vorigerKBID As Object = FirstRow("select max(kbid) from buchkassabuch")
+                ' LAST_INSERT_ID is the KBID of the net entry inserted just above on this connection.
+                Dim vorigerKBID As Object = FirstRow("select last_insert_id()")
 
                 sql = $"INSERT INTO buchkassabuch (IDNR, Datum, Typ, Konto, {tableName}, InBuchhaltung, Gruppe, Beschreibung, AuszId_MWST, VorgangTyp, VorgangNummer, Datei) 
                 VALUES (@IDNR, @Datum, @Typ, @Konto, @EinAusGang, @InBuchhaltung, @Gruppe, @Beschreibung, @AuszId_MWST, @VorgangTyp, @VorgangNummer, @Datei)"
@@ -121,9 +121,9 @@ Module ModuleBuchhaltung
                 qry.Parameters.AddWithValue("VorgangNummer", VorgangNummer)
                 qry.Parameters.AddWithValue("Datei", row.Datei)
                 RunSQL(qry)
-                ' After the VAT insert, the highest KBID is the VAT entry. It is written back into
+                ' After the VAT insert, LAST_INSERT_ID is the VAT entry. It is written back into
                 ' the net entry to complete the two-way link.
-                Dim auszIdMWST1 As Object = FirstRow("select max(kbid) from buchkassabuch")
+                Dim auszIdMWST1 As Object = FirstRow("select last_insert_id()")
 
                 RunSQL($"update buchkassabuch set  AuszId_MWST={auszIdMWST1} where KBID={vorigerKBID}")
 
@@ -131,10 +131,10 @@ Module ModuleBuchhaltung
 
             t.Commit()
         Catch ex As Exception
-            ' Errors are only reported, not rethrown, so the caller cannot tell whether the row
-            ' was posted. Closing the connection rolls back what the open transaction wrote.
+            ' Closing the connection rolls back what the open transaction wrote. The error goes on
+            ' to the caller, which reports it and so does not show the booking as done.
             CurrentDB.Close()
-            HandleAppError(ex, Nothing, False)
+            Throw
         End Try
 
     End Sub

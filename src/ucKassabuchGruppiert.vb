@@ -3,7 +3,7 @@ Public Class ucKassabuchGruppiert
         Try
             Dim filter As String = "Jahr=" & Jahr
             If Monat IsNot Nothing Then
-                filter = filter & "and Monat=" & Monat
+                filter = filter & " and Monat=" & Monat
             End If
 
             BuchauszahlungenbetrieblichjahrTableAdapter.Connection.ConnectionString = IntraSell_DLL.FunctionsDB.CurrentDB.ConnectionString

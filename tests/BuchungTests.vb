@@ -69,16 +69,37 @@ Public Class BuchungTests
     <Fact>
     Public Sub J7_WithoutVatGroupNothingIsWritten()
         Exec("delete from buchgruppen where ID = 2")
-        Dim row = Movement()
-        row.Betrag = 120D
-        row.ImportInGruppe = 1
-        row.MitMwSt = True
-        row.MWST = 20
-        row.IDNR = 5
-        row.Datei = ""
-        Assert.Single(CloseDialogs(Sub() ModuleBuchhaltung.ImportiereRow(row)))
+        Using dlg As New ImportBankkontoBewegung
+            dlg.row = Movement()
+            dlg.Show()
+            Pump()
+            dlg.ComboBoxGruppe.SelectedValue = 1
+            Assert.Single(CloseDialogs(Sub() dlg.ButtonKassenbuchung.PerformClick()))
+            Assert.Equal(Drawing.Color.Red, dlg.ButtonKassenbuchung.ForeColor)
+        End Using
         Assert.Equal(0, Query("select * from buchkassabuch").Rows.Count)
-        Assert.Equal(0UL, Convert.ToUInt64(Query("select Importiert from `umsaetze-girokonto`").Rows(0)(0)))
+        ' What runs later on the program's connection is written, not held in the failed booking's transaction.
+        IntraSell_DLL.FunctionsDB.RunSQL("update `umsaetze-girokonto` set Buchungstext = 'später'")
+        Dim m = Query("select Importiert, Buchungstext from `umsaetze-girokonto`").Rows(0)
+        Assert.Equal((0UL, "später"), (Convert.ToUInt64(m(0)), CStr(m(1))))
+    End Sub
+
+    <Fact>
+    Public Sub J7_EntriesStayLinkedWhenAnotherSessionBooksMeanwhile()
+        ' Another session holds buchgruppen while the booking waits to read its VAT group, and books an entry of its own.
+        Using other As New MySqlConnection(IntraSell_DLL.FunctionsDB.CurrentDB.ConnectionString)
+            other.Open()
+            Call New MySqlCommand("lock tables buchgruppen write", other).ExecuteNonQuery()
+            Dim meanwhile = Threading.Tasks.Task.Run(Sub()
+                                                         Threading.Thread.Sleep(1000)
+                                                         Exec("insert into buchkassabuch (Datum, Typ, Konto, BetragEingang, Gruppe, Beschreibung) values (@p0, 'Bar', 'Bar', 5, 5, 'Andere')", Today)
+                                                         Call New MySqlCommand("unlock tables", other).ExecuteNonQuery()
+                                                     End Sub)
+            Dim k = Book(120D, 1, True)
+            meanwhile.Wait()
+            Dim net = k.Select("Gruppe = 1")(0), vat = k.Select("Gruppe = 2")(0)
+            Assert.Equal({vat("KBID"), net("KBID")}, {net("AuszId_MWST"), vat("AuszId_MWST")})
+        End Using
     End Sub
 
     <Fact>
