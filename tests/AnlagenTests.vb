@@ -43,7 +43,7 @@ Public Class AnlagenTests
             ds.buchanlagen_abschreibung.Rows.Add(Nothing, "A4", 2026, 100D)
             ds.buchanlagen_abschreibung.Select("AnlagenNr = 'A1'")(0)("Summe") = 450D
             ds.buchanlagen.Rows.Find("A2").Delete()
-            Assert.Empty(CloseDialogs(Sub() form.ParentBindingNavigator.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Speichern").PerformClick()))
+            Assert.Empty(PressSave(form))
         End Using
         Assert.Equal({"A1", "A3", "A4"}, Query("select AnlagenNr from buchanlagen order by AnlagenNr").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Assert.Equal({"A1 2024 450.00", "A4 2025 100.00", "A4 2026 100.00"},
@@ -60,7 +60,6 @@ Public Class AnlagenTests
             form.Show()
             Pump()
             Dim nav = form.ParentBindingNavigator
-            Dim save = nav.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Speichern")
             form.ActiveControl = form.dgvAnlagen
             nav.AddNewItem.PerformClick()
             form.dgvAnlagen.CurrentRow.Cells(0).Value = "A4"
@@ -70,12 +69,12 @@ Public Class AnlagenTests
             form.DataGridView2.CurrentCell = form.DataGridView2.CurrentRow.Cells(3)
             form.DataGridView2.BeginEdit(True)
             form.DataGridView2.EditingControl.Text = "100"
-            Assert.Empty(CloseDialogs(Sub() save.PerformClick()))
+            Assert.Empty(PressSave(form))
             Pump()
             Assert.Equal({"A4"}, form.dgvAnlagen.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
             ' A second save finds the new row again under the id that the database gave it.
             form.DataGridView2.CurrentRow.Cells(3).Value = 120D
-            Assert.Empty(CloseDialogs(Sub() save.PerformClick()))
+            Assert.Empty(PressSave(form))
         End Using
         Assert.Equal({"A4 2026 120.00"}, Query("select AnlagenNr, Jahr, Summe from buchanlagen_abschreibung where AnlagenNr = 'A4'").Rows.Cast(Of DataRow).
                         Select(Function(r) FormattableString.Invariant($"{r(0)} {r(1)} {r(2):0.00}")))

@@ -39,7 +39,7 @@ Public Class KontenTests
             nav.AddNewItem.PerformClick()
             form.DataGridView1.CurrentCell = form.DataGridView1.Rows(2).Cells(1)
             form.DataGridView1.CurrentCell.Value = "Neu"
-            Assert.Empty(CloseDialogs(Sub() nav.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Speichern").PerformClick()))
+            Assert.Empty(PressSave(form))
         End Using
         Assert.Equal({"Umbenannt", "Bleibt", "Neu"}, Query("select GruppeName from buchgruppen order by ID").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
     End Sub
@@ -56,7 +56,7 @@ Public Class KontenTests
             grid.CurrentCell = grid.CurrentRow.Cells(2)
             grid.BeginEdit(True)
             grid.EditingControl.Text = "Aufwand"
-            Assert.Empty(CloseDialogs(Sub() form.ParentBindingNavigator.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Speichern").PerformClick()))
+            Assert.Empty(PressSave(form))
             Pump()
             Assert.Equal({"Alt", "Versicherung"}, GridNames(form))
         End Using

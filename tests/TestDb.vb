@@ -48,6 +48,11 @@ Public Class TestDb
         Return titles
     End Function
 
+    ''' <summary>Presses the Speichern button of the form's navigator; returns the titles of the windows that it opened.</summary>
+    Public Shared Function PressSave(form As IntraSell_Net_Base.AbstractForm) As List(Of String)
+        Return CloseDialogs(Sub() form.ParentBindingNavigator.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Speichern").PerformClick())
+    End Function
+
     ''' <summary>Lets the forms handle their pending events.</summary>
     Public Shared Sub Pump()
         For i = 1 To 20
