@@ -16,7 +16,7 @@ Public Class Anlagen
             HandleAppError(ex, Nothing, False)
         End Try
     End Sub
-    Friend Sub GrartikelBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles MyBase.Save
+    Friend Sub Form_Save(sender As Object, e As EventArgs) Handles MyBase.Save
         Try
             EndGridEdits(dgvAnlagen, DataGridView2)
             Me.DsAnlagenBindingSource.EndEdit()

@@ -69,7 +69,7 @@ Public Class ImportBankkontoBewegung
         End Try
     End Sub
 
-    Private Sub ComboBoxRechnung_Validated(sender As Object, e As EventArgs) Handles ComboBoxRechnung.SelectedValueChanged
+    Private Sub ComboBoxRechnung_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBoxRechnung.SelectedValueChanged
         Try
             ' Picking an invoice overwrites customer, group, VAT split and rate. The group is set
             ' first, because its change handler writes the group's rate; the fixed 20 set

@@ -27,7 +27,7 @@ Public Class Konten
         Me.BuchgruppenTableAdapter.Fill(Me.DsBuchGruppen.buchgruppen)
     End Sub
 
-    Friend Sub GrartikelBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Save
+    Friend Sub Form_Save(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Save
         Try
             ' Commits the cell still being edited into its DataSet row (Mono's Validate does not); without
             ' this, Update would miss the last change.

@@ -25,7 +25,7 @@ Public Class Main
             HandleAppError(ex, Nothing, False)
         End Try
     End Sub
-    Private Sub FormImportArtikel_Verlassen() Handles Me.Verlassen
+    Private Sub Form_Verlassen() Handles Me.Verlassen
         Me.Close()
     End Sub
     Public Sub InitConn()
