@@ -54,7 +54,7 @@ Public Class ImportBankkontoBewegung
                 ImportiereRow(row)
                 ' Set only after ImportiereRow returns. If the import throws, the flag stays unset
                 ' and the button turns red.
-                row.ImportInBuchhaltung = UInt64.MaxValue
+                row.ImportInBuchhaltung = True
                 Me.ButtonKassenbuchung.ForeColor = Color.Green
                 Dim m As New Achtung()
                 m.ShowMessage("Buchunge durchgeführt", "Die Buchung wurde erfolreich durchgeführt!", Nothing)
@@ -105,7 +105,7 @@ Public Class ImportBankkontoBewegung
     Private Sub CheckBoxMitMWST_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxMitMWST.CheckedChanged
         If (Me.CheckBoxMitMWST.Checked) Then
             If (Not IsNumeric(TextBoxMWST.Text)) Then
-                TextBoxMWST.Text = GetMSWTVonGruppe()
+                TextBoxMWST.Text = GetMWSTVonGruppe()
             End If
         Else
             TextBoxMWST.Text = ""
@@ -115,14 +115,14 @@ Public Class ImportBankkontoBewegung
     ''' Returns "10" when the group's FinanzOnlineNrUst is "029" and "20" in every other case,
     ''' including no selection, a null value or an error.
     ''' </summary>
-    Public Function GetMSWTVonGruppe()
+    Public Function GetMWSTVonGruppe()
         Try
             If (Me.ComboBoxGruppe.SelectedValue IsNot Nothing) Then
                 If (IsNumeric(Me.ComboBoxGruppe.SelectedValue)) Then
                     Dim sel1 As String = String.Format("select FinanzOnlineNrUst from buchGruppen where ID={0}", CLng(Me.ComboBoxGruppe.SelectedValue))
-                    Dim mstw = IntraSell_DLL.FunctionsVars.FirstRow(sel1)
-                    If (Not IsDBNull(mstw)) Then
-                        If (mstw = "029") Then
+                    Dim finanzOnlineNrUst = IntraSell_DLL.FunctionsVars.FirstRow(sel1)
+                    If (Not IsDBNull(finanzOnlineNrUst)) Then
+                        If (finanzOnlineNrUst = "029") Then
                             Return "10"
                         End If
                         Return "20"
@@ -152,7 +152,7 @@ Public Class ImportBankkontoBewegung
     ''' </summary>
     Private Sub ComboBoxGruppe_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBoxGruppe.SelectedValueChanged
         Try
-            Dim res = GetMSWTVonGruppe()
+            Dim res = GetMWSTVonGruppe()
             If (res > 0) Then
                 Me.TextBoxMWST.Text = res
             Else

@@ -58,7 +58,7 @@ Public Class ImportBankkontoBewegungen
             'File selection 
             Dim dlg As New OpenFileDialog
             dlg.ShowDialog()
-            Dim Datei As Object = dlg.FileName
+            Dim Datei As String = dlg.FileName
 
             If System.IO.File.Exists(Datei) Then
                 ImportiereDatei(Me, Datei, "EasyBank")
@@ -73,7 +73,7 @@ Public Class ImportBankkontoBewegungen
             'File selection 
             Dim dlg As New OpenFileDialog
             dlg.ShowDialog()
-            Dim Datei As Object = dlg.FileName
+            Dim Datei As String = dlg.FileName
 
             If System.IO.File.Exists(Datei) Then
                 ImportiereDatei(Me, Datei, "Visa")
@@ -99,10 +99,10 @@ Public Class ImportBankkontoBewegungen
     End Sub
 
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
-        Dim column = DirectCast(sender, DataGridView)
+        Dim grid = DirectCast(sender, DataGridView)
 
         ' RowIndex -1 is the header row, so clicking the column header opens nothing.
-        If TypeOf column.Columns(e.ColumnIndex) Is DataGridViewButtonColumn AndAlso e.RowIndex >= 0 Then
+        If TypeOf grid.Columns(e.ColumnIndex) Is DataGridViewButtonColumn AndAlso e.RowIndex >= 0 Then
             ShowImportDialog()
         End If
 

@@ -23,7 +23,7 @@ Module ModuleBuchhaltung
             Dim betragOhneMwst As Double
 
             Dim MWST As Integer = 0
-            Dim vzIstInBuchhaltung1 As Integer = row.ImportInGruppe
+            Dim gruppe As Integer = row.ImportInGruppe
             Dim VorgangTyp As Object = Nothing
             Dim VorgangNummer As Object = Nothing
 
@@ -48,7 +48,7 @@ Module ModuleBuchhaltung
 
 
             ' Zero counts as incoming.
-            Dim tableName As String = IIf(row.Betrag < 0, "BetragAusgang", "BetragEingang")
+            Dim betragSpalte As String = IIf(row.Betrag < 0, "BetragAusgang", "BetragEingang")
             Dim idnr As Integer = 1
             If Not IsNull(row.IDNR) Then idnr = row.IDNR
             sql = "update `umsaetze-girokonto` set ImportInBuchhaltung=True, Importiert=True, MitMwSt=@MitMWST, ImportInGruppe=@Gruppe, IDNR=@IDNR, RechnungsNummer=@RechnungsNummer
@@ -57,14 +57,14 @@ Module ModuleBuchhaltung
             qry.Connection = CurrentDB
 
             qry.Parameters.AddWithValue("MitMwSt", row.MitMwSt)
-            qry.Parameters.AddWithValue("Gruppe", vzIstInBuchhaltung1)
+            qry.Parameters.AddWithValue("Gruppe", gruppe)
             qry.Parameters.AddWithValue("IDNR", idnr)
             qry.Parameters.AddWithValue("ID", row.ID)
             qry.Parameters.AddWithValue("MWST", If(row.IsMWSTNull, 0, row.MWST))
             qry.Parameters.AddWithValue("RechnungsNummer", If(row.IsRechnungsNummerNull, 0, row.RechnungsNummer))
             RunSQL(qry)
 
-            sql = $"INSERT INTO buchkassabuch (IDNR, Datum, Typ, Konto, {tableName}, InBuchhaltung, Gruppe, Beschreibung, VorgangTyp, VorgangNummer, Datei) 
+            sql = $"INSERT INTO buchkassabuch (IDNR, Datum, Typ, Konto, {betragSpalte}, InBuchhaltung, Gruppe, Beschreibung, VorgangTyp, VorgangNummer, Datei) 
                 VALUES (@IDNR, @Datum, @Typ, @Konto, @EinAusGang, @InBuchhaltung, @Gruppe, @Beschreibung, @VorgangTyp, @VorgangNummer, @Datei)"
             qry = New MySqlCommand(sql)
             qry.Connection = CurrentDB
@@ -77,7 +77,7 @@ Module ModuleBuchhaltung
             ' -100.00 is stored as 100.00.
             qry.Parameters.AddWithValue("EinAusGang", IIf(row.Betrag < 0, -1, 1) * betragOhneMwst)
             qry.Parameters.AddWithValue("InBuchhaltung", True)
-            qry.Parameters.AddWithValue("Gruppe", vzIstInBuchhaltung1)
+            qry.Parameters.AddWithValue("Gruppe", gruppe)
             qry.Parameters.AddWithValue("Beschreibung", row.Buchungstext)
             qry.Parameters.AddWithValue("VorgangTyp", VorgangTyp)
             qry.Parameters.AddWithValue("VorgangNummer", VorgangNummer)
@@ -90,7 +90,7 @@ Module ModuleBuchhaltung
                 ' Betrag. For example, 120.00 - 100.00 = 20.00.
                 mwstBetrag = Math.Round(row.Betrag - betragOhneMwst, 2)
                 mwstBetrag = IIf(row.Betrag < 0, -1, 1) * mwstBetrag
-                If tableName = "BetragEingang" Then
+                If betragSpalte = "BetragEingang" Then
                     mwstGruppe = FirstRow($"select id from buchGruppen where gruppename like '%MWST {row.MWST}%'")
                 Else
                     mwstGruppe = FirstRow($"select id from buchGruppen where finanzonlinenrust = '060r'")
@@ -104,7 +104,7 @@ Module ModuleBuchhaltung
                 ' LAST_INSERT_ID is the KBID of the net entry inserted just above on this connection.
                 Dim vorigerKBID As Object = FirstRow("select last_insert_id()")
 
-                sql = $"INSERT INTO buchkassabuch (IDNR, Datum, Typ, Konto, {tableName}, InBuchhaltung, Gruppe, Beschreibung, AuszId_MWST, VorgangTyp, VorgangNummer, Datei) 
+                sql = $"INSERT INTO buchkassabuch (IDNR, Datum, Typ, Konto, {betragSpalte}, InBuchhaltung, Gruppe, Beschreibung, AuszId_MWST, VorgangTyp, VorgangNummer, Datei) 
                 VALUES (@IDNR, @Datum, @Typ, @Konto, @EinAusGang, @InBuchhaltung, @Gruppe, @Beschreibung, @AuszId_MWST, @VorgangTyp, @VorgangNummer, @Datei)"
                 qry = New MySqlCommand(sql)
                 qry.Connection = CurrentDB
@@ -123,9 +123,9 @@ Module ModuleBuchhaltung
                 RunSQL(qry)
                 ' After the VAT insert, LAST_INSERT_ID is the VAT entry. It is written back into
                 ' the net entry to complete the two-way link.
-                Dim auszIdMWST1 As Object = FirstRow("select last_insert_id()")
+                Dim mwstKBID As Object = FirstRow("select last_insert_id()")
 
-                RunSQL($"update buchkassabuch set  AuszId_MWST={auszIdMWST1} where KBID={vorigerKBID}")
+                RunSQL($"update buchkassabuch set  AuszId_MWST={mwstKBID} where KBID={vorigerKBID}")
 
             End If
 

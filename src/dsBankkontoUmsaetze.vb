@@ -96,21 +96,12 @@ Partial Public Class dsBankkontoUmsaetze
             End Set
         End Property
 
-        Public Property ImportInBuchhaltung As UInt64
+        Public Property ImportInBuchhaltung As Boolean
             Get
                 Return Me("ImportInBuchhaltung")
             End Get
-            Set(value As UInt64)
+            Set(value As Boolean)
                 Me("ImportInBuchhaltung") = value
-            End Set
-        End Property
-
-        Public Property Importiert As UInt64
-            Get
-                Return Me("Importiert")
-            End Get
-            Set(value As UInt64)
-                Me("Importiert") = value
             End Set
         End Property
 
