@@ -41,8 +41,7 @@ Public Class Main
         ' Fills the current year and the ten years before it, newest first, so index 0 is the
         ' current year (for example 2025 down to 2015).
         For i As Integer = 0 To 10
-            Dim Jahr As Integer = Today.Year
-            cbJahr.Items.Add(Jahr - i)
+            cbJahr.Items.Add(Today.Year - i)
         Next
         cbJahr.SelectedIndex = 0
     End Sub
@@ -83,11 +82,11 @@ Public Class Main
     End Sub
     Sub ShowReport_MWST(ByVal ReportViewer1 As ReportViewer, ByVal reportName As String)
         Try
-            Dim ds_2 As New dsKassa
-            Dim ta_2 As New dsKassaTableAdapters.buch_mwst_monatsweiseTableAdapter
-            ta_2.Connection.ConnectionString = FunctionsDB.CurrentDB.ConnectionString
-            ds_2.EnforceConstraints = False
-            ta_2.Fill(ds_2.buch_mwst_monatsweise)
+            Dim dsReport As New dsKassa
+            Dim taReport As New dsKassaTableAdapters.buch_mwst_monatsweiseTableAdapter
+            taReport.Connection.ConnectionString = FunctionsDB.CurrentDB.ConnectionString
+            dsReport.EnforceConstraints = False
+            taReport.Fill(dsReport.buch_mwst_monatsweise)
 
 
             ' The resource name is the root namespace plus the file name, so renaming the .rdlc
@@ -95,7 +94,7 @@ Public Class Main
             ReportViewer1.LocalReport.ReportEmbeddedResource = "IntraSell_Buchhaltung." & reportName
             ' This name must match the dataset name inside the .rdlc file, or the report finds no
             ' data.
-            Dim rds As New ReportDataSource("buch_mwst_monatsweise", CType(ds_2.buch_mwst_monatsweise, DataTable))
+            Dim rds As New ReportDataSource("buch_mwst_monatsweise", dsReport.buch_mwst_monatsweise)
             ReportViewer1.LocalReport.DataSources.Add(rds)
             ReportViewer1.RefreshReport()
 
@@ -118,17 +117,17 @@ Public Class Main
     End Sub
     Sub ShowReport_Anlagen(ByVal ReportViewer1 As ReportViewer, ByVal reportName As String)
         Try
-            Dim ds_2 As New dsAnlagen
-            Dim ta_2 As New dsAnlagenTableAdapters.buchAnlagenAuswertungTableAdapter
-            ta_2.Connection.ConnectionString = FunctionsDB.CurrentDB.ConnectionString
+            Dim dsReport As New dsAnlagen
+            Dim taReport As New dsAnlagenTableAdapters.buchAnlagenAuswertungTableAdapter
+            taReport.Connection.ConnectionString = FunctionsDB.CurrentDB.ConnectionString
 
             ' Set before Fill, so rows that break the dataset's constraints do not stop the load.
-            ds_2.EnforceConstraints = False
+            dsReport.EnforceConstraints = False
 
-            ta_2.Fill(ds_2.buchAnlagenAuswertung)
+            taReport.Fill(dsReport.buchAnlagenAuswertung)
 
             ReportViewer1.LocalReport.ReportEmbeddedResource = "IntraSell_Buchhaltung." & reportName
-            Dim rds As New ReportDataSource("buchAnlagenAuswertung", CType(ds_2.buchAnlagenAuswertung, DataTable))
+            Dim rds As New ReportDataSource("buchAnlagenAuswertung", dsReport.buchAnlagenAuswertung)
             ReportViewer1.LocalReport.DataSources.Add(rds)
             ReportViewer1.RefreshReport()
 
@@ -164,10 +163,10 @@ Public Class Main
 
     Private Sub ManuelleBuchungToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ManuelleBuchungToolStripMenuItem.Click
         Try
-            Dim ds_2 As New dsBankkontoUmsaetze
+            Dim dsUmsaetze As New dsBankkontoUmsaetze
             ' NewRow only creates the row and does not add it to the table; the dialog edits this
             ' prefilled row.
-            ImportBankkontoBewegung.row = ds_2._umsaetze_girokonto.NewRow
+            ImportBankkontoBewegung.row = dsUmsaetze._umsaetze_girokonto.NewRow
             ImportBankkontoBewegung.row.ID = 0
             ImportBankkontoBewegung.row.Betrag = 0
             ' "Bar" marks the booking as cash instead of a bank account movement.

@@ -165,7 +165,7 @@ Public Module ModuleBankCSVImport
 
             ' Quotes are removed from the whole line before splitting, so a quoted field
             ' containing ';' is split into two columns.
-            Dim col = Clean(csvZeile).Replace($"""", "").Split(";")
+            Dim col = Clean(csvZeile).Replace("""", "").Split(";")
 
             Dim iBAN As Object = col(4)
             Dim auszugsnummer As String = ""
@@ -232,7 +232,7 @@ Public Module ModuleBankCSVImport
     End Function
     Private Function Clean(v As String)
         ' Quotes are removed, not escaped.
-        Return v.Replace("'", "").Replace($"""", "")
+        Return v.Replace("'", "").Replace("""", "")
     End Function
 
     Private Function SqlText(v As Object) As String
