@@ -14,7 +14,7 @@ Public Class AnlagenTests
     End Function
 
     <Fact>
-    Public Sub J3_LowerGridFollowsTheSelectedAsset()
+    Public Sub LowerGridFollowsTheSelectedAsset()
         Using form As New Anlagen
             form.Show()
             Pump()
@@ -33,7 +33,7 @@ Public Class AnlagenTests
     End Sub
 
     <Fact>
-    Public Sub J3_SaveWritesNewEditedAndDeletedRows()
+    Public Sub SaveWritesNewEditedAndDeletedRows()
         Using form As New Anlagen
             form.Show()
             Pump()
@@ -52,7 +52,7 @@ Public Class AnlagenTests
     End Sub
 
     <Fact>
-    Public Sub J3_AssetAndDepreciationAddedWithTheNavigatorAreSaved()
+    Public Sub AssetAndDepreciationAddedWithTheNavigatorAreSaved()
         ' The first asset: the window opens with no asset current.
         Exec("delete from buchanlagen_abschreibung")
         Exec("delete from buchanlagen")

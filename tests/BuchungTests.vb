@@ -35,7 +35,7 @@ Public Class BuchungTests
     End Function
 
     <Fact>
-    Public Sub J7_IncomingWithInvoiceIsSplitAndLinked()
+    Public Sub IncomingWithInvoiceIsSplitAndLinked()
         Dim k = Book(120D, 1, True, 4711)
         Assert.Equal(2, k.Rows.Count)
         Dim net = k.Rows(0), vat = k.Rows(1)
@@ -52,14 +52,14 @@ Public Class BuchungTests
     End Sub
 
     <Fact>
-    Public Sub J7_OutgoingIsPositiveInBetragAusgangWithInputTaxGroup()
+    Public Sub OutgoingIsPositiveInBetragAusgangWithInputTaxGroup()
         Dim k = Book(-60D, 5, True)
         Assert.Equal({"5 50,00", "4 10,00"}, k.Rows.Cast(Of DataRow).Select(Function(r) $"{r("Gruppe")} {r("BetragAusgang")}").ToArray())
         Assert.True(k.Rows.Cast(Of DataRow).All(Function(r) IsDBNull(r("BetragEingang")) AndAlso IsDBNull(r("VorgangTyp"))))
     End Sub
 
     <Fact>
-    Public Sub J7_WithoutSplitOneEntryOfTheWholeAmount()
+    Public Sub WithoutSplitOneEntryOfTheWholeAmount()
         Dim k = Book(-35.5D, 5, False)
         Assert.Equal(1, k.Rows.Count)
         Assert.Equal(35.5D, CDec(k.Rows(0)("BetragAusgang")))
@@ -67,7 +67,7 @@ Public Class BuchungTests
     End Sub
 
     <Fact>
-    Public Sub J7_WithoutVatGroupNothingIsWritten()
+    Public Sub WithoutVatGroupNothingIsWritten()
         Exec("delete from buchgruppen where ID = 2")
         Using dlg As New ImportBankkontoBewegung
             dlg.row = Movement()
@@ -85,7 +85,7 @@ Public Class BuchungTests
     End Sub
 
     <Fact>
-    Public Sub J7_EntriesStayLinkedWhenAnotherSessionBooksMeanwhile()
+    Public Sub EntriesStayLinkedWhenAnotherSessionBooksMeanwhile()
         ' Another session holds buchgruppen while the booking waits to read its VAT group, and books an entry of its own.
         Using other As New MySqlConnection(IntraSell_DLL.FunctionsDB.CurrentDB.ConnectionString)
             other.Open()
@@ -103,7 +103,7 @@ Public Class BuchungTests
     End Sub
 
     <Fact>
-    Public Sub J7_DialogAppliesItsRulesAndPosts()
+    Public Sub DialogAppliesItsRulesAndPosts()
         Using dlg As New ImportBankkontoBewegung
             dlg.row = Movement()
             dlg.Show()
@@ -129,7 +129,7 @@ Public Class BuchungTests
     End Sub
 
     <Fact>
-    Public Sub J8_ManualBookingOpensTheDialogWithACashRow()
+    Public Sub ManualBookingOpensTheDialogWithACashRow()
         Dim shown As String = Nothing
         Using main As New Main
             main.Show()

@@ -35,7 +35,7 @@ Public Class ImportTests
     Private Shared ReadOnly Recent As Date = Today.AddDays(-10)
 
     <Fact>
-    Public Sub J6_HelloBank()
+    Public Sub HelloBankRecentLinesAreImported()
         Dim rows = Import("HelloBank",
             "IBAN;Auszugsnummer;Buchungsdatum;Valutadatum;Umsatzzeit;Zahlungsreferenz;Waehrung;Betrag;Buchungstext;Buchungstext2",
             $"AT111;00012;{Recent:yyyy-MM-dd};{Recent:yyyy-MM-dd};2026-01-01-10.00.00.000000;RE 4711;EUR;-1.234,56;Miete;Dezember",
@@ -44,7 +44,7 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub J6_EasyBank()
+    Public Sub EasyBankRecentLinesAreImported()
         Dim rows = Import("EasyBank",
             "IBAN;Text;Buchungsdatum;Valutadatum;Betrag;Verwendungszweck",
             $"AT222;Gutschrift Kunde;{Recent:dd.MM.yyyy};{Recent:dd.MM.yyyy};2.500,10;RE 12",
@@ -53,7 +53,7 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub J6_Visa()
+    Public Sub VisaLinesOfTheLast730DaysAreImported()
         Dim old As Date = Today.AddDays(-800)
         Dim rows = Import("Visa",
             """Buchungsdatum"";""Umsatzzeit"";""Valutadatum"";""Text"";""Karte"";""Waehrung"";""Betrag""",
@@ -63,7 +63,7 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub J6_FailingLineIsReportedAndTheNextImported()
+    Public Sub FailingLineIsReportedAndTheNextImported()
         Dim file As String = Path.GetTempFileName()
         System.IO.File.WriteAllLines(file, {"AT111;1;2026-01-01", $"AT111;00012;{Recent:yyyy-MM-dd};{Recent:yyyy-MM-dd};x;;EUR;5,00;Nach;Fehler"})
         Using form As New IntraSell_Buchhaltung.ImportBankkontoBewegungen
@@ -75,7 +75,7 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub J5_WindowShowsMovementsFromDateAndFilters()
+    Public Sub WindowShowsMovementsFromDateAndFilters()
         For Each m In {(10, "Miete Dezember", -500D), (30, "Strom", -80.5D), (100, "Versicherung", -120D)}
             Exec("insert into `umsaetze-girokonto` (IBAN, Buchungsdatum, Betrag, Buchungstext) values ('AT1', @p0, @p1, @p2)", Today.AddDays(-m.Item1), m.Item3, m.Item2)
         Next
@@ -97,7 +97,7 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub J5_CheckBoxesShowTheFlags()
+    Public Sub CheckBoxesShowTheFlags()
         Exec("insert into `umsaetze-girokonto` (IBAN, Buchungsdatum, Betrag, Buchungstext, ImportInBuchhaltung, Importiert) values
               ('AT1', @p0, 10, 'Gebucht', 1, 1), ('AT1', @p0, 20, 'Offen', 0, 0)", Today.AddDays(-1))
         Using form As New IntraSell_Buchhaltung.ImportBankkontoBewegungen

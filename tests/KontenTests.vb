@@ -6,7 +6,7 @@ Public Class KontenTests
     End Function
 
     <Fact>
-    Public Sub J4_ImportOfTheChartDoublesNothing()
+    Public Sub ImportOfTheChartDoublesNothing()
         Using form As New Konten
             form.Show()
             Pump()
@@ -26,7 +26,7 @@ Public Class KontenTests
     End Sub
 
     <Fact>
-    Public Sub J4_EditAddDeleteAreSaved()
+    Public Sub EditAddDeleteAreSaved()
         Exec("insert into buchgruppen (ID, GruppeName) values (1, 'Alt'), (2, 'Weg'), (3, 'Bleibt')")
         Using form As New Konten
             form.Show()
@@ -45,7 +45,7 @@ Public Class KontenTests
     End Sub
 
     <Fact>
-    Public Sub J4_GroupAddedWithTheNavigatorIsSavedWithTheValueBeingTyped()
+    Public Sub GroupAddedWithTheNavigatorIsSavedWithTheValueBeingTyped()
         Exec("insert into buchgruppen (ID, GruppeName) values (1, 'Alt')")
         Using form As New Konten
             form.Show()

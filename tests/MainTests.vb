@@ -28,7 +28,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J1_ShowsThisYearsGroupsAndTotals()
+    Public Sub ShowsThisYearsGroupsAndTotals()
         Using form As New IntraSell_Buchhaltung.Main
             form.Show()
             Pump()
@@ -41,7 +41,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J2_LastYearChosenShowsLastYear()
+    Public Sub LastYearChosenShowsLastYear()
         Using form As New IntraSell_Buchhaltung.Main
             form.Show()
             Pump()
@@ -53,7 +53,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J11_CloseButtonClosesMain()
+    Public Sub CloseButtonClosesMain()
         Dim form As New IntraSell_Buchhaltung.Main
         form.Show()
         Pump()

@@ -19,7 +19,7 @@ Public Class ReportTests
     End Function
 
     <Fact>
-    Public Sub J9_MwstReportShowsNetAndVatByMonth()
+    Public Sub MwstReportShowsNetAndVatByMonth()
         Exec("insert into buchgruppen (ID, GruppeName, FinanzOnlineNrUst, UstRelevant) values
               (1, 'Erlöse 20%', '022', 1), (2, 'Erlöse 10%', '029', 1), (3, 'MWST 20', null, 0), (4, 'MWST 10', null, 0), (5, 'Vorsteuer', '060r', 0), (6, 'Büro', '060', 1)")
         Dim y As Integer = Today.Year
@@ -32,7 +32,7 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub J10_AnlagenReportShowsDepreciationByYear()
+    Public Sub AnlagenReportShowsDepreciationByYear()
         Exec("insert into buchanlagen (AnlagenNr, Bezeichnung, GekauftAm, Preis, Abschreibungsmethode) values
               ('A1', 'Laptop', '2024-03-01', 1500, 'linear'), ('A2', 'Auto', '2023-01-15', 30000, 'linear')")
         Exec("insert into buchanlagen_abschreibung (AnlagenNr, Jahr, Summe) values ('A1', 2024, 500), ('A2', 2023, 6000), ('A2', 2024, 6000)")
@@ -43,7 +43,7 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub J9_MissingReportShowsItsErrorInTheControl()
+    Public Sub MissingReportShowsItsErrorInTheControl()
         Using main As New Main, window As New IntraSell_Net_Reports.ReportViewer
             main.InitConn()
             window.Show()
