@@ -31,8 +31,7 @@ Public Class Konten
         Try
             ' Commits the cell still being edited into its DataSet row (Mono's Validate does not); without
             ' this, Update would miss the last change.
-            DataGridView1.EndEdit()
-            Me.BuchgruppenBindingSource.EndEdit()
+            EndGridEdits(DataGridView1)
             Me.BuchgruppenTableAdapter.Update(Me.DsBuchGruppen)
         Catch ex As Exception
             HandleAppError(ex)
